@@ -147,7 +147,7 @@ Public Class FrmMain
         TmrRef.Enabled = True
         TmrRef.Start()
 
-        System.Diagnostics.Process.Start("http://www.galrito.example/Url/TmRmd")
+        Try : System.Diagnostics.Process.Start("http://www.galrito.example/Url/TmRmd") : Catch ex As Exception : End Try
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -402,7 +402,7 @@ Public Class FrmMain
     End Sub
 
     Private Sub Menu_About_Update_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_About_Update.Click
-        System.Diagnostics.Process.Start("http://www.galrito.example/Url/TmRmd?Ver=091106")
+        Try : System.Diagnostics.Process.Start("http://www.galrito.example/Url/TmRmd?Ver=091106") : Catch ex As Exception : End Try
     End Sub
 
     Private Sub Menu_About_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu_About_About.Click
