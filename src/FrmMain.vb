@@ -46,7 +46,7 @@ Public Class FrmMain
         ' remainder 5, 3720 / 60 = 62 Mod 60 = 2, hours 1, giving "还有01小时02分". Seconds are
         ' dropped.
         IntMint = (IntFlipSecd - IntSecd_) / 60 Mod 60
-        IntHour = (IntFlipSecd - IntSecd_) / 60 / 60
+        IntHour = (IntFlipSecd - IntSecd_) \ 60 \ 60
         Return StrDirct & String.Format("{0:D2}", IntHour) & "小时" & String.Format("{0:D2}", IntMint) & "分"
     End Function
 
