@@ -8,13 +8,13 @@ Module Ui
     Private Marshaller As Control
     Friend ReadOnly InfPath As String = Path.Combine(Application.StartupPath, "Inf.txt")
 
-    Sub Run(ByVal inf As String, ByVal body As Action(Of TmRmd.FrmMain))
+    Sub Run(ByVal infText As String, ByVal body As Action(Of TmRmd.FrmMain))
         If Marshaller Is Nothing Then
             Dim ready As New System.Threading.ManualResetEvent(False)
             Dim loopThread As New System.Threading.Thread(
                 Sub()
                     Marshaller = New Control()
-                    Dim handle = Marshaller.Handle
+                    Dim handle = Marshaller.Handle ' Invoke needs the handle made on this thread.
                     ready.Set()
                     Application.Run()
                 End Sub)
@@ -27,7 +27,7 @@ Module Ui
         Marshaller.Invoke(New MethodInvoker(
             Sub()
                 Try
-                    File.WriteAllText(InfPath, inf, System.Text.Encoding.UTF8)
+                    File.WriteAllText(InfPath, infText, System.Text.Encoding.UTF8)
                     Dim form = TmRmd.My.MyProject.Forms.FrmMain
                     form.Show()
                     body(form)
