@@ -66,9 +66,9 @@ Public Class FrmMain
         For i = 0 To UBound(ArrInfs, 1)
             If ArrInfs(i) <> "" Then
                 ReDim Preserve ArrStrInf(1, CntInfs)
-                ' A line with no "|" throws here. Text after a second "|" is dropped.
+                ' A line with no "|" throws here. The note keeps any further "|".
                 ArrStrInf(0, CntInfs) = Split(ArrInfs(i), "|")(0)
-                ArrStrInf(1, CntInfs) = Split(ArrInfs(i), "|")(1)
+                ArrStrInf(1, CntInfs) = Split(ArrInfs(i), "|", 2)(1)
                 CntInfs = CntInfs + 1
             End If
         Next

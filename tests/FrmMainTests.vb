@@ -56,13 +56,14 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Sub DeleteRemovesOnlyTheSelectedLine()
-        Ui.Run(Entry(10, "萝卜") & Entry(60, "白菜"), Sub(f)
-            f.Lst.SelectedIndex = 0
+    Sub DeleteRemovesOnlyTheSelectedLineWholeEvenWithASeparatorInTheNote()
+        Dim kept = Entry(10, "萝卜|二号")
+        Ui.Run(kept & Entry(60, "白菜|一号"), Sub(f)
+            f.Lst.SelectedIndex = 1
             f.BtnDel.PerformClick()
-            Assert.DoesNotContain("萝卜", Inf())
-            Assert.Contains("|白菜" & vbCrLf, Inf())
+            Assert.Equal(kept, Inf())
             Assert.Equal(1, f.Lst.Items.Count)
+            Assert.EndsWith("   萝卜|二号", f.Lst.Items(0))
         End Sub)
     End Sub
 
