@@ -338,7 +338,7 @@ Public Class FrmMain
         IsRmd4 = ChkRmd4.Checked
         Tmr.Stop()
         Tmr.Enabled = False
-        Tmr.Interval = IntRmdItv * 1000
+        Try : Tmr.Interval = IntRmdItv * 1000 : Catch ex As Exception : End Try
         Tmr.Enabled = True
         Tmr.Start()
         BtnRmdAply.Enabled = False
