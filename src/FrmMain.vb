@@ -86,22 +86,22 @@ Public Class FrmMain
     ''' its time. It stops early after a pass with no swap.
     ''' </summary>
     Sub SortArr(ByVal ArrStr(,))
-        Dim BoolSorted As Boolean
+        Dim BoolSwapped As Boolean
         For CntBig = 0 To ArrStr.GetUpperBound(1)
-            BoolSorted = False
-            For CntMint = ArrStr.GetUpperBound(1) - 1 To CntBig Step -1
-                If CDate(ArrStr(0, CntMint + 1)) < CDate(ArrStr(0, CntMint)) Then
+            BoolSwapped = False
+            For CntSmall = ArrStr.GetUpperBound(1) - 1 To CntBig Step -1
+                If CDate(ArrStr(0, CntSmall + 1)) < CDate(ArrStr(0, CntSmall)) Then
                     Dim TmpStr0, TmpStr1 As String
-                    TmpStr0 = ArrStr(0, CntMint + 1)
-                    TmpStr1 = ArrStr(1, CntMint + 1)
-                    ArrStr(0, CntMint + 1) = ArrStr(0, CntMint)
-                    ArrStr(1, CntMint + 1) = ArrStr(1, CntMint)
-                    ArrStr(0, CntMint) = TmpStr0
-                    ArrStr(1, CntMint) = TmpStr1
-                    BoolSorted = True
+                    TmpStr0 = ArrStr(0, CntSmall + 1)
+                    TmpStr1 = ArrStr(1, CntSmall + 1)
+                    ArrStr(0, CntSmall + 1) = ArrStr(0, CntSmall)
+                    ArrStr(1, CntSmall + 1) = ArrStr(1, CntSmall)
+                    ArrStr(0, CntSmall) = TmpStr0
+                    ArrStr(1, CntSmall) = TmpStr1
+                    BoolSwapped = True
                 End If
             Next
-            If Not BoolSorted Then Exit Sub
+            If Not BoolSwapped Then Exit Sub
         Next
     End Sub
 
