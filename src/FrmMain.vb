@@ -32,21 +32,21 @@ Public Class FrmMain
     Dim IsRmd4 As Boolean
 
     Function Secd2MintHour(ByVal IntSecd As Integer) As String
-        Dim IntHour, IntMint, IntSecd_, IntFlipSecd As Integer
+        Dim IntHour, IntMint, IntRemSecd, IntFlipSecd As Integer
         Dim StrDirct As String
         If IntSecd >= 0 Then
             StrDirct = "还有"
             IntFlipSecd = IntSecd
         Else
             StrDirct = "已过去"
-            IntFlipSecd = 0 - IntSecd
+            IntFlipSecd = -IntSecd
         End If
-        IntSecd_ = IntFlipSecd Mod 60
-        ' In VB "/" binds tighter than Mod, so this is whole minutes Mod 60. For 3725 seconds:
-        ' remainder 5, 3720 / 60 = 62 Mod 60 = 2, hours 1, giving "还有01小时02分". Seconds are
+        IntRemSecd = IntFlipSecd Mod 60
+        ' In VB "\" binds tighter than Mod, so this is whole minutes Mod 60. For 3725 seconds:
+        ' remainder 5, 3720 \ 60 = 62 Mod 60 = 2, hours 1, giving "还有01小时02分". Seconds are
         ' dropped.
-        IntMint = (IntFlipSecd - IntSecd_) / 60 Mod 60
-        IntHour = (IntFlipSecd - IntSecd_) \ 60 \ 60
+        IntMint = (IntFlipSecd - IntRemSecd) \ 60 Mod 60
+        IntHour = (IntFlipSecd - IntRemSecd) \ 60 \ 60
         Return StrDirct & String.Format("{0:D2}", IntHour) & "小时" & String.Format("{0:D2}", IntMint) & "分"
     End Function
 
